@@ -112,8 +112,8 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim dr As DataRow
 
-        ' Only the rows are removed; the columns and the binding stay, so the grid refreshes and
-        ' re-measures row heights as each new row is added.
+        ' Only the rows are removed; the columns and the binding stay, so the grid refreshes as
+        ' each new row is added. The new rows' heights are measured at the end.
         dt.Clear()
 
         ' Load leaves this True, so the first click shows the Else set and each click after that
@@ -190,6 +190,7 @@ Public Class Form1
             dr.Item(0) = "" : dr.Item(1) = "Comedor"
             dt.Rows.Add(dr)
         End If
+        DataGridView1.AutoResizeRows(DataGridViewAutoSizeRowsMode.AllCellsExceptHeaders)
     End Sub
 
     ''' <summary>

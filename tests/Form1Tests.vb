@@ -23,6 +23,29 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub Button1_SwapsTheOrderAndFitsTheRows()
+        Using f As New TestDGVWordWrap.Form1
+            f.Show()
+            Dim g As DataGridView = Grid(f, "DataGridView1")
+            Dim b As Button = CType(f.Controls("Button1"), Button)
+            b.PerformClick()
+            Assert.Equal(11, g.Rows.Count)
+            Assert.Equal("2", g.Rows(0).Cells(0).Value)
+            Assert.Equal("MILANESA DE RES CON ARROZ", g.Rows(0).Cells(1).Value)
+            Assert.Equal("", g.Rows(10).Cells(0).Value)
+            Assert.Equal("Comedor", g.Rows(10).Cells(1).Value)
+            For Each r As DataGridViewRow In g.Rows
+                Assert.True(r.Height >= r.GetPreferredHeight(r.Index, DataGridViewAutoSizeRowMode.AllCellsExceptHeader, True))
+            Next
+            b.PerformClick()
+            Assert.Equal(11, g.Rows.Count)
+            Assert.Equal("1", g.Rows(0).Cells(0).Value)
+            Assert.Equal("AGUA JAMAICA", g.Rows(0).Cells(1).Value)
+            Assert.Equal("Comedor", g.Rows(10).Cells(1).Value)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FormatDataGridView_GivesABoundGridTheSameLook()
         Using f As New TestDGVWordWrap.Form1
             f.Show()

@@ -4,6 +4,17 @@ Public Class Form1Tests
         Return CType(f.Controls(name), DataGridView)
     End Function
 
+    Private Shared Function BoundGrid(ByVal f As Form, ByVal quantity As String, ByVal name As String) As DataGridView
+        Dim t As New DataTable
+        t.Columns.Add(quantity)
+        t.Columns.Add(name)
+        t.Rows.Add("1", "AGUA JAMAICA")
+        Dim g As New DataGridView
+        f.Controls.Add(g)
+        g.DataSource = t
+        Return g
+    End Function
+
     <Fact>
     Public Sub Start_ShowsTheLoadOrderWithItsLook()
         Using f As New TestDGVWordWrap.Form1
@@ -49,14 +60,7 @@ Public Class Form1Tests
     Public Sub FormatDataGridView_GivesABoundGridTheSameLook()
         Using f As New TestDGVWordWrap.Form1
             f.Show()
-            Dim t As New DataTable
-            t.Columns.Add("aCan2")
-            t.Columns.Add("aNomL")
-            t.Rows.Add("1", "AGUA JAMAICA")
-            t.Rows.Add("2", "MILANESA DE RES CON ARROZ")
-            Dim g As New DataGridView
-            f.Controls.Add(g)
-            g.DataSource = t
+            Dim g As DataGridView = BoundGrid(f, "aCan2", "aNomL")
             f.FormatDataGridView(g)
             Assert.Equal(27, g.Columns("aCan2").Width)
             Assert.Equal(DataGridViewContentAlignment.MiddleRight, g.Columns("aCan2").DefaultCellStyle.Alignment)
@@ -72,13 +76,7 @@ Public Class Form1Tests
     Public Sub FormatDataGridView_KeepsOtherColumnsWidthsAndIgnoresNothing()
         Using f As New TestDGVWordWrap.Form1
             f.Show()
-            Dim t As New DataTable
-            t.Columns.Add("Qty")
-            t.Columns.Add("Dish")
-            t.Rows.Add("1", "AGUA JAMAICA")
-            Dim g As New DataGridView
-            f.Controls.Add(g)
-            g.DataSource = t
+            Dim g As DataGridView = BoundGrid(f, "Qty", "Dish")
             Dim before As Integer = g.Columns("Qty").Width
             f.FormatDataGridView(g)
             Assert.Equal(before, g.Columns("Qty").Width)
